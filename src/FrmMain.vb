@@ -53,7 +53,7 @@ Public Class FrmMain
         LstOption.SelectedIndex = 0
         ' The logo is set after the selection, so it is not replaced by the entry 0 picture.
         ' Images are loaded from the current directory.
-        Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\logo.bmp")
+        Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/logo.bmp")
     End Sub
 
     Private Sub LblLink_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -63,15 +63,15 @@ Public Class FrmMain
     Private Sub LstOption_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstOption.SelectedIndexChanged
         Select Case LstOption.SelectedIndex
             Case 0
-                Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\addnew.bmp")
+                Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/addnew.bmp")
             Case 1
-                Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\reminder.bmp")
+                Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/reminder.bmp")
             Case 2
-                Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\edit.bmp")
+                Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/edit.bmp")
             Case 3
-                Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\mileage.bmp")
+                Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/mileage.bmp")
             Case 4
-                Me.ImgLogo.Image = Image.FromFile(CurDir() + "\img\roadtrip.bmp")
+                Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/roadtrip.bmp")
         End Select
     End Sub
 

@@ -10,7 +10,7 @@ Public Class FrmSponsor
         lblSponsor.Text = "This Copy of the Trans-Roster" & vbNewLine & "Has been Brought to you by:"
         ' Resolved from the working directory. FromFile throws when the file is missing and locks
         ' it while the image lives.
-        picLogo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\img\logo.bmp")
+        picLogo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/img/logo.bmp")
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
