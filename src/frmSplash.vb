@@ -44,8 +44,13 @@ Public Class FrmSplash
     Private Sub CmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         ' Hidden, not closed: closing the form passed to Application.Run would end the program.
         Me.Hide()
-        Dim objForm As FrmMain = New FrmMain()
-        objForm.Show()
+        If BoolAd Then
+            Dim objSponsor As New FrmSponsor()
+            objSponsor.Show()
+        Else
+            Dim objForm As FrmMain = New FrmMain()
+            objForm.Show()
+        End If
     End Sub
     Private Sub FrmSplash_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ModMain.GetSettings()

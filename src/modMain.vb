@@ -104,7 +104,11 @@ Module ModMain
         StrLogo = fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\Dorrovex\TransRoster", "Logo")
         StrWebSite = fnGetRegKey(enRegRoot.HKEY_LOCAL_MACHINE, "Software\Dorrovex\TransRoster", "Website")
         BoolEval = False
+        BoolAd = StrLogo <> ""
         strWebPath = StrWebSite & "/"
+        ' The vehicle file and the service log sit beside schedule.xml.
+        strFile = CurDir() & "/auto.dat"
+        StrLogFile = CurDir() & "/service.log"
 
     End Sub
     ''' <summary>
@@ -189,7 +193,7 @@ Module ModMain
             txtEmail = txtEmail & "body=" & Body
         End If
 
-        rtn_val = ShellExecute(0, "open", txtEmail, Nothing, Nothing, SW_SHOW)
+        rtn_val = ShellExecute(0, "open", txtEmail, "", "", SW_SHOW)
 
         OpenEmail = rtn_val = 0
 
