@@ -42,6 +42,6 @@ fi
 dotnet build tests -nologo -v q
 cd tests/bin/Debug/net48
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mono "$runner" ZendeLio.Tests.exe -noshadow | tee "$out/tests.log"
+timeout 900 mono "$runner" ZendeLio.Tests.exe -noshadow | tee "$out/tests.log"
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$out/tests.log" |
     awk '{ t += $1; e += $2; f += $3; s += $4 } END { print t - f - s " passed, " f + e " failed, " s + 0 " skipped"; exit (f + e > 0 || t == 0) }'
