@@ -26,8 +26,11 @@ Public Class FrmEdit
         LblNext.Text = "Next service: " & LngMiles & " miles"
         Dim xmlDoc As New Xml.XmlDocument
         xmlDoc.XmlResolver = Nothing
-        xmlDoc.Load(CurDir() & "/schedule.xml")
-        Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
+        ' Without a saved schedule (offline first run) the list stays empty, as in FrmSchedule.
+        If IO.File.Exists(CurDir() & "/schedule.xml") Then
+            xmlDoc.Load(CurDir() & "/schedule.xml")
+            Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
+        End If
     End Sub
 
     ''' <summary>

@@ -13,9 +13,11 @@ Public Class FrmSchedule
         Dim xmlDoc As New Xml.XmlDocument
         xmlDoc.XmlResolver = Nothing
         ' Reads the copy saved by the splash screen. If no download ever succeeded, the file is
-        ' missing and Load throws.
-        xmlDoc.Load(CurDir() & "/schedule.xml")
-        Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
+        ' missing and the list stays empty.
+        If IO.File.Exists(CurDir() & "/schedule.xml") Then
+            xmlDoc.Load(CurDir() & "/schedule.xml")
+            Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
+        End If
         ' An item is selected only if this mileage is in the list, and selecting it raises
         ' SelectedIndexChanged, which loads its page.
         CmbMileage.Text = ModMain.LngMiles

@@ -53,8 +53,12 @@ Public Class MainTests
 
     <Fact>
     Public Sub MileageScheduleOpensAt5000AndFollowsChoice()
-        File.Copy(Path.Combine(Site, "schedule.xml"), "schedule.xml")
         main.LstOption.SelectedIndex = 3
+        Assert.Equal({"Maintenance Notice:"}, Answering(Sub() main.CmdNext.PerformClick()))
+        Assert.Empty(Shown(Of FrmSchedule)().CmbMileage.Items)
+        Shown(Of FrmSchedule)().Close()
+
+        File.Copy(Path.Combine(Site, "schedule.xml"), "schedule.xml")
         Assert.Equal({"Maintenance Notice:"}, Answering(Sub() main.CmdNext.PerformClick()))
         Dim schedule = Shown(Of FrmSchedule)()
         Assert.Equal({"3000", "5000", "7500"}, schedule.CmbMileage.Items.Cast(Of String))
