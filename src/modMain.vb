@@ -34,7 +34,8 @@ Module ModMain
 
     ''' <summary>
     ''' The schedule entries must be in ascending order. LngMiles ends on the first entry not below
-    ''' LngTotalMiles; with entries 3000, 6000, 9000 and a total of 4500 it ends at 6000.
+    ''' LngTotalMiles; with entries 3000, 6000, 9000 and a total of 4500 it ends at 6000. Past the
+    ''' last entry it ends on the last.
     ''' </summary>
     Public Sub OpenSchedule()
 
@@ -58,12 +59,13 @@ Module ModMain
 
             i += 1
 
-        Loop While LngMiles < LngTotalMiles
+        Loop While LngMiles < LngTotalMiles And i < listNodes.Count
 
     End Sub
     ''' <summary>
     ''' This finds the first entry not below LngOldMiles, then moves to the entry after it. With
-    ''' 3000, 6000, 9000 and an old value of 6000, LngMiles becomes 9000.
+    ''' 3000, 6000, 9000 and an old value of 6000, LngMiles becomes 9000. It stays on the last entry
+    ''' when there is none after it.
     ''' </summary>
     Public Sub ResetSchedule()
 
@@ -86,10 +88,10 @@ Module ModMain
 
             i += 1
 
-        Loop While LngSchedMiles < LngOldMiles
+        Loop While LngSchedMiles < LngOldMiles And i < listNodes.Count
 
         ' i already points one past the matched entry.
-        ListNode = xmlDoc.DocumentElement.ChildNodes(i)
+        If i < listNodes.Count Then ListNode = xmlDoc.DocumentElement.ChildNodes(i)
 
         LngSchedMiles = CInt(Val(ListNode.Attributes(0).Value))
 

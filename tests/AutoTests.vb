@@ -59,12 +59,12 @@ Public Class AutoTests
 
     <Fact>
     Public Sub ScheduleRulesAtAndBetweenEntries()
-        For Each c In {(4500, 6000), (6000, 6000), (1, 3000)}
+        For Each c In {(4500, 6000), (6000, 6000), (1, 3000), (10000, 9000)}
             LngTotalMiles = c.Item1
             OpenSchedule()
             Assert.Equal(c.Item2, LngMiles)
         Next
-        For Each c In {(6000, 9000), (4500, 9000), (0, 6000)}
+        For Each c In {(6000, 9000), (4500, 9000), (0, 6000), (9000, 9000), (10000, 9000)}
             LngOldMiles = c.Item1
             ResetSchedule()
             Assert.Equal(c.Item2, LngMiles)
