@@ -197,7 +197,7 @@ Module ModMain
 
         rtn_val = ShellExecute(0, "open", txtEmail, "", "", SW_SHOW)
 
-        OpenEmail = rtn_val = 0
+        OpenEmail = rtn_val > 32
 
     End Function
 

@@ -40,6 +40,9 @@ Public Class MainTests
         Environment.SetEnvironmentVariable("PATH", CurDir() & ":" & Environment.GetEnvironmentVariable("PATH"))
         main.MnuHelpContact.PerformClick()
         Assert.Equal("mailto:support@vendor.example?subject=Trans-Roster Technical Support", File.ReadAllText("opened").TrimEnd())
+        Assert.True(OpenEmail("support@vendor.example"))
+        Script("xdg-open", "exit 127")
+        Assert.False(OpenEmail("support@vendor.example"))
     End Sub
 
     <Fact>
