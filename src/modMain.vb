@@ -121,17 +121,19 @@ Module ModMain
 
         FileOpen(1, strFile, OpenMode.Input, OpenAccess.Read)
 
-        Input(1, StrVinNumber)
-        Input(1, IntYear)
-        Input(1, StrMake)
-        Input(1, StrModel)
-        Input(1, DtmDate)
-        Input(1, LngTotalMiles)
-        Input(1, LngMiles)
-        Input(1, intAvgMiles)
-        Input(1, BoolCheck)
-
-        FileClose(1)
+        Try
+            Input(1, StrVinNumber)
+            Input(1, IntYear)
+            Input(1, StrMake)
+            Input(1, StrModel)
+            Input(1, DtmDate)
+            Input(1, LngTotalMiles)
+            Input(1, LngMiles)
+            Input(1, intAvgMiles)
+            Input(1, BoolCheck)
+        Finally
+            FileClose(1)
+        End Try
 
     End Sub
     ''' <summary>
@@ -145,10 +147,11 @@ Module ModMain
         'To write data to the file, you use the PRINT statement.  Writing
         'to a file is just like using Title.Print, except (obviously) the 
         'data is printed to a file instead of to the form. 
-        Print(1, StrVinNumber & vbCrLf)
+        'Text goes through WriteLine, which quotes it, so a comma in it is read back whole.
+        WriteLine(1, StrVinNumber)
         Print(1, IntYear & vbCrLf)
-        Print(1, StrMake & vbCrLf)
-        Print(1, StrModel & vbCrLf)
+        WriteLine(1, StrMake)
+        WriteLine(1, StrModel)
         Print(1, DtmDate & vbCrLf)
         Print(1, LngTotalMiles & vbCrLf)
         Print(1, LngMiles & vbCrLf)

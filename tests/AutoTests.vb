@@ -17,7 +17,7 @@ Public Class AutoTests
         entry.TxtVin.Text = "1HGCM82633A004352"
         entry.TxtYear.Text = "2003"
         entry.TxtMake.Text = "Honda"
-        entry.TxtModel.Text = "Accord"
+        entry.TxtModel.Text = "Accord, EX"
         entry.TxtMiles.Text = "4500"
         entry.TxtAvgMiles.Text = ""
         entry.ChkCheck.Checked = True
@@ -27,7 +27,7 @@ Public Class AutoTests
         StrVinNumber = Nothing : IntYear = 0 : StrMake = Nothing : StrModel = Nothing : DtmDate = Nothing
         LngTotalMiles = 0 : LngMiles = 0 : intAvgMiles = -1 : BoolCheck = False
         GetAuto()
-        Assert.Equal(New Object() {"1HGCM82633A004352", 2003, "Honda", "Accord", 4500L, 6000L, 0, True},
+        Assert.Equal(New Object() {"1HGCM82633A004352", 2003, "Honda", "Accord, EX", 4500L, 6000L, 0, True},
                      {StrVinNumber, IntYear, StrMake, StrModel, LngTotalMiles, LngMiles, intAvgMiles, BoolCheck})
         Assert.Equal(Today, DtmDate)
     End Sub
