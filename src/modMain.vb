@@ -39,8 +39,10 @@ Module ModMain
     ''' </summary>
     Public Sub OpenSchedule()
 
-        ' The path is relative to the current directory, not to the program's folder.
+        ' The path is relative to the current directory, not to the program's folder. Without a
+        ' saved schedule (offline first run) LngMiles stays as it is.
         strXmlPath = CurDir() & "/schedule.xml"
+        If Not IO.File.Exists(strXmlPath) Then Exit Sub
 
         Dim xmlDoc As XmlDocument = New XmlDocument()
         xmlDoc.Load(strXmlPath)
@@ -70,6 +72,7 @@ Module ModMain
     Public Sub ResetSchedule()
 
         strXmlPath = CurDir() & "/schedule.xml"
+        If Not IO.File.Exists(strXmlPath) Then Exit Sub
 
         Dim xmlDoc As XmlDocument = New XmlDocument()
         xmlDoc.Load(strXmlPath)
@@ -115,10 +118,11 @@ Module ModMain
     End Sub
     ''' <summary>
     ''' Fields are read in the same order SaveAuto writes them. File number 1 is shared with
-    ''' SaveAuto and WriteLog.
+    ''' SaveAuto and WriteLog. Before any auto is saved the values stay as they are.
     ''' </summary>
     Public Sub GetAuto()
 
+        If Not IO.File.Exists(strFile) Then Exit Sub
         FileOpen(1, strFile, OpenMode.Input, OpenAccess.Read)
 
         Try

@@ -58,6 +58,24 @@ Public Class AutoTests
     End Sub
 
     <Fact>
+    Public Sub OfflineFirstRunEditsAddsAndLogsWithoutSchedule()
+        File.Delete("schedule.xml")
+        Dim edit As New FrmEdit()
+        edit.Show()
+        Assert.Empty(edit.CmbMileage.Items)
+        Dim entry As New FrmEntry()
+        entry.Show()
+        entry.TxtModel.Text = "Accord"
+        LngMiles = 0
+        Assert.Equal({"Next Service"}, Answering(Sub() entry.CmdSave.PerformClick()))
+        edit = New FrmEdit()
+        edit.Show()
+        Assert.Equal("Accord", edit.TxtModel.Text)
+        Assert.Equal({"Next Service"}, Answering(Sub() edit.CmdLog.PerformClick()))
+        Assert.Equal(0, LngMiles)
+    End Sub
+
+    <Fact>
     Public Sub ScheduleRulesAtAndBetweenEntries()
         For Each c In {(4500, 6000), (6000, 6000), (1, 3000), (10000, 9000)}
             LngTotalMiles = c.Item1

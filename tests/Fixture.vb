@@ -52,8 +52,11 @@ Module Fixture
                                    Next
                                End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         Return captions
     End Function
 
