@@ -61,6 +61,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub LstOption_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstOption.SelectedIndexChanged
+        ' The picture replaced is disposed, which releases its file.
+        Dim OldImage As Image = Me.ImgLogo.Image
         Select Case LstOption.SelectedIndex
             Case 0
                 Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/addnew.bmp")
@@ -73,6 +75,7 @@ Public Class FrmMain
             Case 4
                 Me.ImgLogo.Image = Image.FromFile(CurDir() + "/img/roadtrip.bmp")
         End Select
+        If OldImage IsNot Nothing AndAlso OldImage IsNot Me.ImgLogo.Image Then OldImage.Dispose()
     End Sub
 
     ''' <summary>
