@@ -17,7 +17,7 @@ Public Class FrmRegistration
     ''' <summary>
     ''' The label's own text is opened with the default handler.
     ''' </summary>
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeb.LinkClicked
+    Private Sub lblWeb_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblWeb.LinkClicked
         System.Diagnostics.Process.Start(lblWeb.Text)
     End Sub
 End Class

@@ -14,18 +14,18 @@ Public Class FrmSplash
     Private x As Integer
     Private y As Integer
     Private MsDown As Boolean
-    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseDown
+    Private Sub PicLogo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseDown
         Call GetXY()
         MsDown = True
     End Sub
 
-    Private Sub PictureBox1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseMove
+    Private Sub PicLogo_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseMove
         If MsDown = True Then
             Call MoveForm()
         End If
     End Sub
 
-    Private Sub PictureBox1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseUp
+    Private Sub PicLogo_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLogo.MouseUp
         MsDown = False
     End Sub
 
