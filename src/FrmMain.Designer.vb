@@ -15,7 +15,7 @@ Partial Class FrmMain
 	Public WithEvents MnuHelpContact As System.Windows.Forms.MenuItem
 	Friend WithEvents Panel2 As System.Windows.Forms.Panel
 	Public WithEvents MnuHelp As System.Windows.Forms.MenuItem
-	Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+	Friend WithEvents MnuRegister As System.Windows.Forms.MenuItem
 	Friend WithEvents LinkDorrovex As System.Windows.Forms.LinkLabel
 	Public WithEvents LblChoose As System.Windows.Forms.Label
 	Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -39,7 +39,7 @@ Partial Class FrmMain
 		Me.MnuHelp = New System.Windows.Forms.MenuItem
 		Me.MnuHelpAbout = New System.Windows.Forms.MenuItem
 		Me.MnuHelpContact = New System.Windows.Forms.MenuItem
-		Me.MenuItem1 = New System.Windows.Forms.MenuItem
+		Me.MnuRegister = New System.Windows.Forms.MenuItem
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
 		Me.Frame1 = New System.Windows.Forms.GroupBox
 		Me.LblChoose = New System.Windows.Forms.Label
@@ -57,7 +57,7 @@ Partial Class FrmMain
 		'
 		'MainMenu1
 		'
-		Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuFile, Me.MnuHelp, Me.MenuItem1})
+		Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuFile, Me.MnuHelp, Me.MnuRegister})
 		Me.MnuFile.Index = 0
 		Me.MnuFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MnuFileExit})
 		Me.MnuFile.Text = "&File"
@@ -70,8 +70,8 @@ Partial Class FrmMain
 		Me.MnuHelpAbout.Text = "&About"
 		Me.MnuHelpContact.Index = 1
 		Me.MnuHelpContact.Text = "&Contact"
-		Me.MenuItem1.Index = 2
-		Me.MenuItem1.Text = "&Register"
+		Me.MnuRegister.Index = 2
+		Me.MnuRegister.Text = "&Register"
 		'
 		'Frame1
 		'

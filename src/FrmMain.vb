@@ -127,7 +127,7 @@ Public Class FrmMain
         System.Diagnostics.Process.Start("http://www.vendor.example")
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub MnuRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuRegister.Click
         Dim frm As New FrmRegistration()
         frm.Show()
     End Sub

@@ -17,7 +17,7 @@ Public Class MainTests
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LstOption, {EventArgs.Empty})
         Assert.NotNull(Shown(Of FrmEntry)())
 
-        main.MenuItem1.PerformClick()
+        main.MnuRegister.PerformClick()
         Assert.NotNull(Shown(Of FrmRegistration)())
     End Sub
 
