@@ -47,7 +47,7 @@ Module ModMain
         Dim xmlDoc As XmlDocument = New XmlDocument()
         xmlDoc.Load(strXmlPath)
 
-        Dim currCode As XmlNode, i As Long
+        Dim i As Long
         Dim listNodes As XmlNodeList = xmlDoc.DocumentElement.ChildNodes
 
         i = 0
@@ -77,7 +77,7 @@ Module ModMain
         Dim xmlDoc As XmlDocument = New XmlDocument()
         xmlDoc.Load(strXmlPath)
 
-        Dim currCode As XmlNode, i As Long
+        Dim i As Long
         Dim listNodes As XmlNodeList = xmlDoc.DocumentElement.ChildNodes
 
         Dim ListNode As XmlNode
