@@ -56,7 +56,7 @@ Module ModAutoComplete
 					' one character longer and contains it, or when the first character changed. A
 					' deletion, e.g. Tag "300" to Text "30", just records the text. 597 marks a
 					' completion in progress.
-					If ((InStr(1, .Text, .Tag, vbTextCompare) <> 0 And Len(.Tag) = Len(.Text) - 1) Or ((Left(.Text, 1) <> Left(.Tag, 1)) And .Tag <> Nothing)) And .Tag <> CStr(597) Then
+					If ((InStr(1, .Text, .Tag, vbTextCompare) <> 0 And Len(.Tag) = Len(.Text) - 1) Or ((Left(.Text, 1) <> Left(.Tag, 1)) And .Tag <> Nothing)) And .Tag <> "597" Then
 						
 						Dim lngMatch As Long
 						Dim lngStart As Long
@@ -89,7 +89,7 @@ Module ModAutoComplete
 							' counts as one added character.
 							.Tag = strPrevText
 						End If
-					ElseIf .Tag <> CStr(597) Then 
+					ElseIf .Tag <> "597" Then 
 						.Tag = .Text
 					End If
 				End If
