@@ -39,7 +39,7 @@ Module ModAutoComplete
 	'      caused sporadic problems with occasional undesired text
 	'      changes.  Therefore, their use is discouraged.
 	'   4. To be optomized, any combo boxes with the listcount
-	'      greater than 30 (about three game of list items up or
+	'      greater than 30 (about three pages of list items up or
 	'      down) should be set to increment by 30 for the KeyDown
 	'      (pressing Page Up/Down) events.
 	'===================================================================

@@ -186,7 +186,7 @@ Module modReg
 #End Region
 
 
-#Region "Save Regristry Key"
+#Region "Save Registry Key"
 
     ''' <summary>
     ''' Any missing keys along strKey are created first. The value is always stored as a string.
