@@ -24,13 +24,7 @@ Public Class FrmEdit
         TxtAvgMiles.Text = intAvgMiles
         ChkCheck.Checked = BoolCheck
         LblNext.Text = "Next service: " & LngMiles & " miles"
-        Dim xmlDoc As New Xml.XmlDocument
-        xmlDoc.XmlResolver = Nothing
-        ' Without a saved schedule (offline first run) the list stays empty, as in FrmSchedule.
-        If IO.File.Exists(CurDir() & "/schedule.xml") Then
-            xmlDoc.Load(CurDir() & "/schedule.xml")
-            Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
-        End If
+        Call FillScheduleList(Me.CmbMileage)
     End Sub
 
     ''' <summary>

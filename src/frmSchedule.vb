@@ -10,14 +10,7 @@ Public Class FrmSchedule
         LblMileage.Text = ModMain.StrSchedText
         ModMain.ShowWarnMessage()
         Me.Text = "Scheduled Maintenance for " & ModMain.LngMiles & " Miles"
-        Dim xmlDoc As New Xml.XmlDocument
-        xmlDoc.XmlResolver = Nothing
-        ' Reads the copy saved by the splash screen. If no download ever succeeded, the file is
-        ' missing and the list stays empty.
-        If IO.File.Exists(CurDir() & "/schedule.xml") Then
-            xmlDoc.Load(CurDir() & "/schedule.xml")
-            Call AddXmlNode(xmlDoc.DocumentElement, Me.CmbMileage)
-        End If
+        Call FillScheduleList(Me.CmbMileage)
         ' An item is selected only if this mileage is in the list, and selecting it raises
         ' SelectedIndexChanged, which loads its page.
         CmbMileage.Text = ModMain.LngMiles

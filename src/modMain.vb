@@ -226,4 +226,19 @@ Module ModMain
 
     End Sub
 
+    ''' <summary>
+    ''' Fills Cbo from the copy of the schedule saved by the splash screen. If no download ever
+    ''' succeeded (offline first run), the file is missing and the list stays empty.
+    ''' </summary>
+    Public Sub FillScheduleList(ByVal Cbo As ComboBox)
+
+        Dim xmlDoc As New XmlDocument
+        xmlDoc.XmlResolver = Nothing
+        If IO.File.Exists(CurDir() & "/schedule.xml") Then
+            xmlDoc.Load(CurDir() & "/schedule.xml")
+            Call AddXmlNode(xmlDoc.DocumentElement, Cbo)
+        End If
+
+    End Sub
+
 End Module
